@@ -99,6 +99,7 @@ Partial Public Class FrmWhrdz
     End Sub
     Private Sub EnableButtons()
         BtnDefine.Visible = True
+        BtnRemove.Visible = True
     End Sub
 
     ''' <summary>

@@ -48,7 +48,7 @@ Module ModCommon
 
     Public Sub SaveWordList()
         ' Writes one word per line, the format LoadWordList reads.
-        Using writer As New StreamWriter(Path.Combine(My.Application.Info.DirectoryPath, My.Settings.wordfile))
+        Using writer As New StreamWriter(Path.Combine(oAppDataPath, My.Settings.wordfile))
             For Each word As String In WordList
                 writer.WriteLine(word)
             Next
