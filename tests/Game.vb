@@ -49,7 +49,7 @@ Friend Class Game
     End Function
 
     ''' <summary>
-    ''' Letters, or Keys.Back as "\b", typed on the keyboard.
+    ''' Letters, or vbBack for Backspace, typed on the keyboard.
     ''' </summary>
     Friend Shared Sub Type(form As FrmWhrdz, keys As String)
         For Each key As Char In keys
