@@ -127,12 +127,12 @@ Partial Public Class FrmWhrdz
     End Sub
 
     ''' <summary>
-    ''' _col is 0 on an empty row and 5 on a full one. Enter picks a new word or submits the guess,
-    ''' and does nothing with 1 to 4 letters typed.
+    ''' _col is 0 on an empty row and 5 on a full one. Enter picks a new word when no game is running
+    ''' or submits the guess, and does nothing on an empty row mid-game or with 1 to 4 letters typed.
     ''' </summary>
     Private Sub EnterKeyPressed()
 
-        If _col = 0 Then
+        If _col = 0 AndAlso Not isStartedGuessing Then
             StartNewWord()
         ElseIf _col = 5 Then
             CheckGuess()
@@ -142,7 +142,7 @@ Partial Public Class FrmWhrdz
 
     Private Sub EscapeKeyPressed()
 
-        If currentWord Is Nothing Then
+        If Not isStartedGuessing Then
             Me.Close()
         Else
             DrawWord(currentWord, 6, Colour.green, Colour.black)
@@ -585,7 +585,7 @@ Partial Public Class FrmWhrdz
         Dim _alpha As Label = CType(sender, Label)
         Dim _ltr As String = _alpha.Text
 
-        If _col <= 4 Then
+        If isStartedGuessing AndAlso _col <= 4 Then
             AddCharacter(_ltr.ToUpper)
         End If
 

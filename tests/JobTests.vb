@@ -22,6 +22,7 @@ Public Class JobTests
             For i As Integer = 1 To 30
                 form.BtnReturn.PerformClick()
                 If WordList.Count = 1 Then Exit For
+                Game.Press(form, Keys.Escape)
             Next
             Assert.Equal({"apple"}, WordList)
             Assert.Equal("50", form.LblScore.Text)
@@ -41,6 +42,8 @@ Public Class JobTests
             Game.Guess(form, "E")
             Assert.Equal("Success. You guessed the word!", form.LblInstruction.Text)
             Assert.True(form.BtnDefine.Visible)
+            Game.Click(form, "L")
+            Assert.Equal(Color.CornflowerBlue.ToArgb(), Game.Tile(form, 0, 0).ToArgb())
         End Using
     End Sub
 
@@ -52,6 +55,8 @@ Public Class JobTests
             Assert.Equal("Game Abandoned", form.LblInstruction.Text)
             Assert.Equal("1", form.LblAbandoned.Text)
             Assert.Equal(Color.PaleGreen.ToArgb(), Game.Tile(form, 6, 0).ToArgb())
+            Game.Press(form, Keys.Escape)
+            Assert.True(form.IsDisposed)
         End Using
         Using form As FrmWhrdz = Game.Start()
             Game.Press(form, Keys.Escape)

@@ -25,6 +25,8 @@ Public Class RuleTests
             Assert.Equal("Not a valid word", form.LblInstruction.Text)
             Assert.Equal("45", form.LblScore.Text)
             Assert.Null(form.Controls("PicBox10"))
+            Game.Press(form, Keys.Enter)
+            Assert.Equal("45", form.LblScore.Text)
         End Using
     End Sub
 
