@@ -86,10 +86,11 @@ Module ModCommon
                 Dim tmp = BuildDefinitionHtml(extractDictionary, sWord, bNotInLanguage)
                 If bNotInLanguage = False Then
                     sDefinitionHtml = tmp.ToString
-                    If sWord.EndsWith("s") Then
-                        ' TrimEnd strips every trailing "s", so the shorter word never ends in "s"
-                        ' and the recursion stops after one extra lookup. The singular's page is
-                        ' appended only when it is found in a listed language.
+                    If sWord.EndsWith("s") AndAlso Not sWord.EndsWith("ss") Then
+                        ' A word ending in "ss" is no plural. Otherwise TrimEnd strips the one
+                        ' trailing "s", so the shorter word never ends in "s" and the recursion
+                        ' stops after one extra lookup. The singular's page is appended only when
+                        ' it is found in a listed language.
                         sDefinitionHtml1 = CheckWord(sWord.TrimEnd("s"))
                         If sDefinitionHtml1 IsNot Nothing Then sDefinitionHtml += sDefinitionHtml1
                     End If
@@ -217,7 +218,12 @@ Module ModCommon
             .LineAlignment = StringAlignment.Center
             }
 
-        g.DrawString(pLetter.ToUpper, New Font("Consolas", 36), SetPen(pForeColour), oLetterArea, sf)
+        Dim letterFont As New Font("Consolas", 36)
+        g.DrawString(pLetter.ToUpper, letterFont, SetPen(pForeColour), oLetterArea, sf)
+        letterFont.Dispose()
+        sf.Dispose()
+        p.Dispose()
+        g.Dispose()
         Return b
     End Function
 
