@@ -204,7 +204,7 @@ Partial Public Class FrmWhrdz
                 ' size are copied to IMG_* at load.
                 If pRow < 0 Or ctrl.Name = ("PicBox" & pRow & pCol) Then
                     Me.Controls.Remove(ctrl)
-                    If CType(ctrl, PictureBox).Image IsNot Nothing Then CType(ctrl, PictureBox).Image.Dispose()
+                    CType(ctrl, PictureBox).Image?.Dispose()
                     ctrl.Dispose()
                 End If
             End If
