@@ -115,11 +115,11 @@ Partial Public Class FrmWhrdz
 
     End Sub
 
-    Private Sub DrawChar(ByVal pRow As Integer, ByVal _col As Integer, ByVal _char As Char, Optional ByVal pBkColour As Colour = Colour.none, Optional ByVal pForeColour As Colour = Colour.black)
+    Private Sub DrawChar(ByVal pRow As Integer, ByVal pCol As Integer, ByVal _char As Char, Optional ByVal pBkColour As Colour = Colour.none, Optional ByVal pForeColour As Colour = Colour.black)
 
         Dim pbImage As New PictureBox
 
-        AddBoxToForm(pRow, _col, pbImage)
+        AddBoxToForm(pRow, pCol, pbImage)
 
         pbImage.Image = SymbolMaker(_char, pBkColour, pForeColour)
         Me.Invalidate()
@@ -300,14 +300,14 @@ Partial Public Class FrmWhrdz
             SetABC(guessword, _state)
 
             For j As Integer = 0 To 4
-                Dim pForeColour As Colour = Colour.white
+                Dim bkColour As Colour = Colour.white
                 If _state(j) = States.matchandpos Then
-                    pForeColour = Colour.blue
+                    bkColour = Colour.blue
                 End If
                 If _state(j) = States.matchonly Then
-                    pForeColour = Colour.yellow
+                    bkColour = Colour.yellow
                 End If
-                DrawChar(_row, j, guessword(j), pForeColour, Colour.black)
+                DrawChar(_row, j, guessword(j), bkColour, Colour.black)
             Next
 
             If exactmatches = 5 Then
@@ -356,7 +356,7 @@ Partial Public Class FrmWhrdz
             ' LblABC holds "A", so "C" maps to index 2. When a letter appears twice in a guess,
             ' the later cell's state is the one left on the strip.
             Dim _index As Integer = Asc(ltr) - Asc(LblABC.Text(0))
-            Select Case _state(i)
+            Select Case state(i)
                 Case States.matchandpos
                     ABC(_index).ForeColor = Color.White
                     ABC(_index).BackColor = Color.CornflowerBlue
@@ -509,14 +509,14 @@ Partial Public Class FrmWhrdz
         ShowPlayerStats()
     End Sub
 
-    Private Sub GameWonScore(ByVal _row As Integer)
+    Private Sub GameWonScore(ByVal pRow As Integer)
         playerStats.gamesWon += 1
         playerStats.totalScore += score
         ' Grows guessCt when it is shorter than needed, for example after Reset empties it.
-        While _row >= playerStats.guessCt.Count
+        While pRow >= playerStats.guessCt.Count
             playerStats.guessCt.Add(0)
         End While
-        playerStats.guessCt.Item(_row) += 1
+        playerStats.guessCt.Item(pRow) += 1
         ShowPlayerStats()
     End Sub
 
@@ -597,19 +597,19 @@ Partial Public Class FrmWhrdz
 
     End Sub
 
-    Private Sub AddBoxToForm(pRow As Integer, _col As Integer, _picBox As PictureBox)
+    Private Sub AddBoxToForm(pRow As Integer, pCol As Integer, _picBox As PictureBox)
 
         With _picBox
             ' With PicSample at (12, 479) and 52 × 52, column 0 lands at x = 12 + 62 = 74 and
             ' column 4 at x = 322. Row 0 lands at y = 479 - 6 × 62 = 107 and row 6 at y = 479.
-            .Location = New Point(IMG_LEFT + (IMG_WIDTH + 10) * (_col + 1), IMG_TOP - (6 - pRow) * (IMG_HEIGHT + 10))
+            .Location = New Point(IMG_LEFT + (IMG_WIDTH + 10) * (pCol + 1), IMG_TOP - (6 - pRow) * (IMG_HEIGHT + 10))
             .Size = New Size(IMG_WIDTH, IMG_HEIGHT)
-            .Name = "PicBox" & pRow & _col
+            .Name = "PicBox" & pRow & pCol
         End With
 
         ' Each cell is drawn with a new PictureBox, so the old one with the same name is removed
         ' first to keep boxes from stacking.
-        RemoveImages(pRow, _col)
+        RemoveImages(pRow, pCol)
 
         Me.Controls.Add(_picBox)
     End Sub
