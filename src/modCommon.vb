@@ -75,7 +75,7 @@ Module ModCommon
     Public Function CheckWord(ByVal sWord As String) As String
         Dim bNotInLanguage As Boolean
         Dim sDefinitionHtml As String = Nothing
-        Dim sDefinitionHtml1 As String = Nothing
+        Dim sSingularHtml As String = Nothing
         ' Returns Nothing when the download fails, when the response cannot be parsed, or when no
         ' listed language matches.
         Dim sWikiPage As String = NavigateToUrl(My.Settings.wikiExtractSearch & sWord)
@@ -91,8 +91,8 @@ Module ModCommon
                         ' trailing "s", so the shorter word never ends in "s" and the recursion
                         ' stops after one extra lookup. The singular's page is appended only when
                         ' it is found in a listed language.
-                        sDefinitionHtml1 = CheckWord(sWord.TrimEnd("s"))
-                        If sDefinitionHtml1 IsNot Nothing Then sDefinitionHtml += sDefinitionHtml1
+                        sSingularHtml = CheckWord(sWord.TrimEnd("s"))
+                        If sSingularHtml IsNot Nothing Then sDefinitionHtml += sSingularHtml
                     End If
                 End If
             End If
@@ -210,7 +210,7 @@ Module ModCommon
         ' The letter box covers the whole outlined square, so the letter is centred on the tile.
         Dim oLetterArea As New Rectangle(0, 0, 52, 52)
         Dim p As New Pen(System.Drawing.Color.Black, 4)
-        Dim backBrush As Brush = SetBrush(pBackColour)
+        Dim backBrush As Brush = GetBackBrush(pBackColour)
         g.FillRectangle(backBrush, workspace)
         g.DrawRectangle(p, workspace)
         Dim sf As New StringFormat() With {
@@ -219,7 +219,7 @@ Module ModCommon
             }
 
         Dim letterFont As New Font("Consolas", 36)
-        g.DrawString(pLetter.ToUpper, letterFont, SetPen(pForeColour), oLetterArea, sf)
+        g.DrawString(pLetter.ToUpper, letterFont, GetForeBrush(pForeColour), oLetterArea, sf)
         letterFont.Dispose()
         sf.Dispose()
         p.Dispose()
@@ -230,7 +230,7 @@ Module ModCommon
     ''' <summary>
     ''' Every colour except red draws black text.
     ''' </summary>
-    Private Function SetPen(ByVal _colour As Colour) As Brush
+    Private Function GetForeBrush(ByVal _colour As Colour) As Brush
         Select Case _colour
             Case Colour.black : Return Brushes.Black
             Case Colour.red : Return Brushes.Red
@@ -242,7 +242,7 @@ Module ModCommon
     ''' Colour names are keys rather than exact shades: red gives SeaShell, yellow gives Orange, and
     ''' none falls back to White.
     ''' </summary>
-    Private Function SetBrush(ByVal _colour As Colour) As Brush
+    Private Function GetBackBrush(ByVal _colour As Colour) As Brush
         Select Case _colour
             Case Colour.blue : Return Brushes.CornflowerBlue
             Case Colour.red : Return Brushes.SeaShell
